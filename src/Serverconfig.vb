@@ -1,0 +1,2 @@
+Public Class Serverconfig
+End Class

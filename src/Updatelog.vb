@@ -1,0 +1,2 @@
+Public Class Updatelog
+End Class
