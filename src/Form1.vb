@@ -217,7 +217,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FlatButton2_Click(sender As Object, e As EventArgs) Handles btnSync.Click, btnSync.Click
+    Private Sub FlatButton2_Click(sender As Object, e As EventArgs) Handles btnSync.Click
         If My.Settings.lokal = False Then
 
             Try
@@ -320,6 +320,20 @@ Public Class Form1
             My.Settings.autosave = True
             Console.Text = Console.Text & vbNewLine & Date.Now & " Autosave wurde aktiviert"
             Autosave.Start()
+        End If
+
+        My.Settings.Save()
+
+    End Sub
+
+    Private Sub toggleOnepseroncontrol_CheckedChanged(sender As Object) Handles toggleOnepseroncontrol.CheckedChanged
+
+        If My.Settings.personcontrol = True Then
+            My.Settings.personcontrol = False
+            Console.Text = Console.Text & vbNewLine & Date.Now & " Personenkontrolle wurde deaktiviert"
+        ElseIf My.Settings.personcontrol = False Then
+            My.Settings.personcontrol = True
+            Console.Text = Console.Text & vbNewLine & Date.Now & " Personenkontrolle wurde aktiviert"
         End If
 
         My.Settings.Save()
@@ -429,6 +443,8 @@ Public Class Form1
         Catch
             Console.Text = Console.Text & vbNewLine & Date.Now & " Der FTP-Benutzer konnte nicht geändert werden"
         End Try
+
+        My.Settings.Save()
 
         alert.Text = "Die Einstellungen wurden gespeichert. Um diese zu aktivieren, bitte das Programm neu starten!"
         alert.kind = FlatAlertBox._Kind.Info
