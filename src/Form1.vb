@@ -281,7 +281,7 @@ Public Class Form1
     Private Sub FlatButton3_Click(sender As Object, e As EventArgs) Handles btnDel.Click
         'Löschen des selektierten Itesm in der Listbox
         Try
-            listLogs.Items.Remove(listLogs.SelectedItem)
+            listLogs.Items.RemoveAt(listLogs.SelectedIndex)
             Console.Text = Console.Text & vbNewLine & Date.Now & " Item wurde erfolgreich aus der Liste entfernt"
             alert.Hide()
         Catch
