@@ -2,6 +2,8 @@ Imports System.Diagnostics
 Imports System.Net.Sockets
 Imports System.Reflection
 
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' The real FTP server (pyftpdlib on 127.0.0.1:21) for the FTP jobs: started once, stopped at the end.
 Public Class FtpServer
     Implements IDisposable
