@@ -222,18 +222,11 @@ Public Class FlatButton
     End Sub
 End Class
 
-Public Class FlatCheckBox
+' A box that a click checks and unchecks.
+Public MustInherit Class FlatCheckControl
     Inherits FlatControl
 
-    Public Enum _Options
-        Style1
-        Style2
-    End Enum
-
     Private _checked As Boolean
-    Private style As _Options
-    Public Property BaseColor As Color = Color.FromArgb(45, 47, 49)
-    Public Property BorderColor As Color = Color.FromArgb(35, 168, 109)
 
     Public Property Checked As Boolean
         Get
@@ -245,20 +238,32 @@ Public Class FlatCheckBox
         End Set
     End Property
 
+    Protected Overrides Sub OnClick(e As EventArgs)
+        Checked = Not Checked
+        MyBase.OnClick(e)
+    End Sub
+End Class
+
+Public Class FlatCheckBox
+    Inherits FlatCheckControl
+
+    Public Enum _Options
+        Style1
+        Style2
+    End Enum
+
+    Private style As _Options
+    Public Property BaseColor As Color = Color.FromArgb(45, 47, 49)
+    Public Property BorderColor As Color = Color.FromArgb(35, 168, 109)
+
     Public Property Options As _Options
         Get
             Return style
         End Get
         Set(value As _Options)
             style = value
-            Invalidate()
         End Set
     End Property
-
-    Protected Overrides Sub OnClick(e As EventArgs)
-        Checked = Not Checked
-        MyBase.OnClick(e)
-    End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         e.Graphics.Clear(BackColor)
@@ -273,7 +278,7 @@ Public Class FlatCheckBox
 End Class
 
 Public Class FlatToggle
-    Inherits FlatControl
+    Inherits FlatCheckControl
 
     Public Enum _Options
         Style1
@@ -281,19 +286,8 @@ Public Class FlatToggle
         Style3
     End Enum
 
-    Private _checked As Boolean
     Private style As _Options
     Public Event CheckedChanged(sender As Object)
-
-    Public Property Checked As Boolean
-        Get
-            Return _checked
-        End Get
-        Set(value As Boolean)
-            _checked = value
-            Invalidate()
-        End Set
-    End Property
 
     Public Property Options As _Options
         Get
@@ -301,14 +295,13 @@ Public Class FlatToggle
         End Get
         Set(value As _Options)
             style = value
-            Invalidate()
         End Set
     End Property
 
+    ' Only a click raises CheckedChanged: setting Checked from code does not.
     Protected Overrides Sub OnClick(e As EventArgs)
-        Checked = Not Checked
-        RaiseEvent CheckedChanged(Me)
         MyBase.OnClick(e)
+        RaiseEvent CheckedChanged(Me)
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
