@@ -56,7 +56,7 @@ Public MustInherit Class ProgramTest
             File.Delete(f)
         Next
         Environment.CurrentDirectory = Dir
-        before = Directory.GetFileSystemEntries(Path.GetDirectoryName(Dir)).Concat(Directory.GetFileSystemEntries(Dir)).ToArray()
+        before = Directory.GetFileSystemEntries(Dir)
         Directory.CreateDirectory(Path.Combine(Dir, "Data"))
         Settings.autosave = True
         Settings.personcontrol = True
@@ -90,7 +90,7 @@ Public MustInherit Class ProgramTest
         Forms.Form1 = Nothing
         Forms.Pass = Nothing
         Forms.Updatelog = Nothing
-        For Each entry In Directory.GetFileSystemEntries(Path.GetDirectoryName(Dir)).Concat(Directory.GetFileSystemEntries(Dir)).Except(before)
+        For Each entry In Directory.GetFileSystemEntries(Dir).Except(before)
             If Directory.Exists(entry) Then Directory.Delete(entry, True) Else File.Delete(entry)
         Next
     End Sub
