@@ -292,7 +292,7 @@ Public Class Form1
         End Try
 
         Try
-            Dim Logs As String = Application.StartupPath & "\Log.dat"
+            Dim Logs As String = Application.StartupPath & "\log.dat"
 
             ListBox_Save(listLogs, Logs)
             Console.Text = Console.Text & vbNewLine & Date.Now & " Logliste wurde gespeichert"
@@ -363,7 +363,6 @@ Public Class Form1
                 alert.Text = "Konnte Datei nicht speichern (get.dll)"
             End Try
         Else
-            Application.Exit()
         End If
         
     End Sub

@@ -381,6 +381,12 @@ Public Class FlatNumeric
         End If
     End Sub
 
+    ' A quick second press raises DoubleClick instead of Click: it changed Value as well.
+    Protected Overrides Sub OnDoubleClick(e As EventArgs)
+        MyBase.OnDoubleClick(e)
+        OnClick(e)
+    End Sub
+
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         Using b As New SolidBrush(BaseColor), buttons As New SolidBrush(ButtonColor)
             e.Graphics.FillRectangle(b, ClientRectangle)

@@ -109,6 +109,7 @@ Public Class EntryTests
         Dim form = Start()
         WithEntry(form, "bleibt", "")
         WithEntry(form, "weg", "")
+        File.WriteAllLines(Local("log.dat"), {"bleibt", "weg"})
         Click(form.btnDel)
         Assert.Equal({"bleibt"}, form.listLogs.Items.Cast(Of String)())
         Assert.Equal({"bleibt"}, File.ReadAllLines(Local("log.dat")))
@@ -144,6 +145,10 @@ Public Class EntryTests
         Settings.Reload()
         Assert.Equal(11, Settings.fontSize)
         Assert.Equal(11.0F, form.txtInhalt.Font.Size)
+        Raise(numeric, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 2, numeric.Width - 5, 5, 0))
+        Raise(numeric, "OnDoubleClick", EventArgs.Empty)
+        Settings.Reload()
+        Assert.Equal(numeric.Value, Settings.fontSize)
 
         numeric.Value = numeric.Maximum
         press(numeric.Width - 5)

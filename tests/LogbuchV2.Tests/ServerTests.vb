@@ -106,5 +106,12 @@ Public Class ServerTests
         LogIn()
         Raise(Forms.Form1, "FlatClose1_Click", Forms.Form1.FlatClose1, EventArgs.Empty)
         Assert.Equal("0", File.ReadAllText(OnServer("get.dll")))
+
+        Forms.Form1 = Nothing
+        Forms.Pass = Nothing
+        ServerLogbook("1")
+        LogIn()
+        Raise(Forms.Form1, "FlatClose1_Click", Forms.Form1.FlatClose1, EventArgs.Empty)
+        Assert.Equal("1", File.ReadAllText(OnServer("get.dll")))
     End Sub
 End Class
