@@ -4,9 +4,12 @@ Imports System.Drawing.Drawing2D
 Public MustInherit Class FlatControl
     Inherits Control
 
+    ' Every flat control paints itself, double-buffered, again on each resize.
+    Friend Const PaintStyles As ControlStyles = ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or
+                                                 ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw
+
     Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                 ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+        SetStyle(PaintStyles Or ControlStyles.SupportsTransparentBackColor, True)
         ForeColor = Color.White
     End Sub
 
@@ -27,7 +30,7 @@ Public Class FormSkin
     Public Property HeaderMaximize As Boolean
 
     Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+        SetStyle(FlatControl.PaintStyles, True)
     End Sub
 
     Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
@@ -68,7 +71,7 @@ Public Class FlatTabControl
     Public Property BaseColor As Color = Color.FromArgb(45, 47, 49)
 
     Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.ResizeRedraw, True)
+        SetStyle(FlatControl.PaintStyles, True)
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -92,8 +95,7 @@ Public Class FlatGroupBox
     Public Property ShowText As Boolean = True
 
     Sub New()
-        SetStyle(ControlStyles.UserPaint Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
-                 ControlStyles.ResizeRedraw Or ControlStyles.SupportsTransparentBackColor, True)
+        SetStyle(FlatControl.PaintStyles Or ControlStyles.SupportsTransparentBackColor, True)
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
