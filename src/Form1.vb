@@ -73,7 +73,7 @@ Public Class Form1
                 alert.kind = FlatAlertBox._Kind.Info
                 alert.Show()
                 Show()
-            Else
+            ElseIf getinfo.Text = "0" Then
                 getToOneAndUpload()
                 deleteLog()
                 downloadLog()
@@ -348,12 +348,12 @@ Public Class Form1
         Catch
             alert.kind = FlatAlertBox._Kind.Error
             alert.Text = "Konnte Datei nicht speichern (FlatButton4_click)"
+            alert.Show()
         End Try
 
     End Sub
 
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        e.Cancel = True
         If getinfo.Text = "0" Then
             Try
                 getting = "0"
@@ -364,7 +364,7 @@ Public Class Form1
             End Try
         Else
         End If
-        
+        Pass.Close()
     End Sub
 
     Private Sub FlatClose1_Click(sender As Object, e As EventArgs) Handles FlatClose1.Click
@@ -621,7 +621,7 @@ Public Class Form1
                             Console.Text = Console.Text & vbNewLine & Date.Now & " Eintrag außerhalb des Programmordners wurde übersprungen: " & e.FileName
                             Continue For
                         End If
-                        e.Extract(Application.StartupPath)
+                        e.Extract(Application.StartupPath, ExtractExistingFileAction.OverwriteSilently)
                     Next
                 End Using
 

@@ -445,7 +445,7 @@ End Class
 Public Class FlatClose
     Inherits FlatCaptionButton
 
-    ' The form cancels every close itself: the Click handlers run first, then the program ends.
+    ' The Click handlers run first (they give the lock back), then the program ends.
     Protected Overrides Sub OnClick(e As EventArgs)
         MyBase.OnClick(e)
         Environment.Exit(0)

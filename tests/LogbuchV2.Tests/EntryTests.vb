@@ -74,6 +74,12 @@ Public Class EntryTests
         form.txtInhalt.Text = "neu"
         Click(form.btnSave)
         Assert.Equal("neu", IO.File.ReadAllText(file))
+        Assert.False(form.alert.Visible)
+
+        Directory.Delete(Local("Data"), True)
+        Click(form.btnSave)
+        Assert.True(form.alert.Visible)
+        Assert.Equal("Konnte Datei nicht speichern (FlatButton4_click)", form.alert.Text)
     End Sub
 
     <Fact>

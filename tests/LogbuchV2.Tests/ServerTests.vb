@@ -55,6 +55,8 @@ Public Class ServerTests
         LogIn(connect:=False)
         Assert.Equal("0", File.ReadAllText(OnServer("get.dll")))
         Assert.Empty(Forms.Form1.listLogs.Items)
+        Assert.Equal({"alt"}, File.ReadAllLines(Local("log.dat")))
+        Assert.True(File.Exists(Local("Data/alt.dat")))
     End Sub
 
     <Fact>
@@ -92,10 +94,11 @@ Public Class ServerTests
             zip.CreateEntry("Data/Motor.dat")
             zip.CreateEntry("../ausserhalb.dat")
         End Using
+        File.WriteAllText(Local("Data/Motor.dat"), "alt")
         Dim form = Start()
         Connect(form)
         Click(form.btnmanuellDownload)
-        Assert.True(File.Exists(Local("Data/Motor.dat")))
+        Assert.Equal("", File.ReadAllText(Local("Data/Motor.dat")))
         Assert.False(File.Exists(Local("../ausserhalb.dat")))
         Assert.Equal("Download erfolgreich", form.alert.Text)
     End Sub
@@ -113,5 +116,15 @@ Public Class ServerTests
         LogIn()
         Raise(Forms.Form1, "FlatClose1_Click", Forms.Form1.FlatClose1, EventArgs.Empty)
         Assert.Equal("1", File.ReadAllText(OnServer("get.dll")))
+
+        Forms.Form1 = Nothing
+        Forms.Pass = Nothing
+        ServerLogbook("0")
+        LogIn()
+        Dim form = Forms.Form1, pass = Forms.Pass
+        form.Close()
+        Assert.Equal("0", File.ReadAllText(OnServer("get.dll")))
+        Assert.True(form.IsDisposed)
+        Assert.True(pass.IsDisposed)
     End Sub
 End Class
