@@ -208,7 +208,7 @@ Public Class Form1
             alert.Show()
             Console.Text = Console.Text & vbNewLine & Date.Now & " Log konnte nicht gelesen werden"
         End Try
-        Autosave.Start()
+        If My.Settings.autosave Then Autosave.Start()
 
     End Sub
 
@@ -222,7 +222,7 @@ Public Class Form1
 
             Try
                 'erstellen des zip Archivs
-                Dim Archiv As String = "Data.zip"
+                Dim Archiv As String = Application.StartupPath & "\Data.zip"
 
                 Dim Dateien() As String = Directory.GetFiles(Application.StartupPath & "\Data\")
 
@@ -239,6 +239,7 @@ Public Class Form1
                 alert.Text = "Beim Verpacken des ""Data"" Ordners ist ein Fehler aufgetreten"
                 alert.Show()
                 Console.Text = Console.Text & vbNewLine & Date.Now & " Der Data Ordner konnte nicht verpackt werden"
+                Exit Sub
             End Try
 
             'Upload ins Archiv
