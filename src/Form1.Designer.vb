@@ -60,7 +60,7 @@ Partial Class Form1
         Me.toggleAutosave = New Logbuch_V2.FlatToggle()
         Me.FlatGroupBox2 = New Logbuch_V2.FlatGroupBox()
         Me.FlatLabel1 = New Logbuch_V2.FlatLabel()
-        Me.toggleOnepseroncontrol = New Logbuch_V2.FlatToggle()
+        Me.toggleOnePersonControl = New Logbuch_V2.FlatToggle()
         Me.TabPage4 = New System.Windows.Forms.TabPage()
         Me.Console = New Logbuch_V2.FlatTextBox()
         Me.consoleadd = New Logbuch_V2.FlatTextBox()
@@ -589,7 +589,7 @@ Partial Class Form1
         Me.FlatGroupBox2.BackColor = System.Drawing.Color.Transparent
         Me.FlatGroupBox2.BaseColor = System.Drawing.Color.FromArgb(CType(CType(60, Byte), Integer), CType(CType(70, Byte), Integer), CType(CType(73, Byte), Integer))
         Me.FlatGroupBox2.Controls.Add(Me.FlatLabel1)
-        Me.FlatGroupBox2.Controls.Add(Me.toggleOnepseroncontrol)
+        Me.FlatGroupBox2.Controls.Add(Me.toggleOnePersonControl)
         Me.FlatGroupBox2.Font = New System.Drawing.Font("Segoe UI", 10.0!)
         Me.FlatGroupBox2.Location = New System.Drawing.Point(254, 6)
         Me.FlatGroupBox2.Name = "FlatGroupBox2"
@@ -610,18 +610,18 @@ Partial Class Form1
         Me.FlatLabel1.TabIndex = 1
         Me.FlatLabel1.Text = "1 Person kontrolle"
         '
-        'toggleOnepseroncontrol
+        'toggleOnePersonControl
         '
-        Me.toggleOnepseroncontrol.BackColor = System.Drawing.Color.Transparent
-        Me.toggleOnepseroncontrol.Checked = False
-        Me.toggleOnepseroncontrol.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.toggleOnepseroncontrol.Font = New System.Drawing.Font("Segoe UI", 10.0!)
-        Me.toggleOnepseroncontrol.Location = New System.Drawing.Point(22, 74)
-        Me.toggleOnepseroncontrol.Name = "toggleOnepseroncontrol"
-        Me.toggleOnepseroncontrol.Options = Logbuch_V2.FlatToggle._Options.Style3
-        Me.toggleOnepseroncontrol.Size = New System.Drawing.Size(76, 33)
-        Me.toggleOnepseroncontrol.TabIndex = 0
-        Me.toggleOnepseroncontrol.Text = "FlatToggle4"
+        Me.toggleOnePersonControl.BackColor = System.Drawing.Color.Transparent
+        Me.toggleOnePersonControl.Checked = False
+        Me.toggleOnePersonControl.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.toggleOnePersonControl.Font = New System.Drawing.Font("Segoe UI", 10.0!)
+        Me.toggleOnePersonControl.Location = New System.Drawing.Point(22, 74)
+        Me.toggleOnePersonControl.Name = "toggleOnePersonControl"
+        Me.toggleOnePersonControl.Options = Logbuch_V2.FlatToggle._Options.Style3
+        Me.toggleOnePersonControl.Size = New System.Drawing.Size(76, 33)
+        Me.toggleOnePersonControl.TabIndex = 0
+        Me.toggleOnePersonControl.Text = "FlatToggle4"
         '
         'TabPage4
         '
@@ -908,7 +908,7 @@ Partial Class Form1
     Friend WithEvents usertxt As Logbuch_V2.FlatTextBox
     Friend WithEvents FlatGroupBox5 As Logbuch_V2.FlatGroupBox
     Friend WithEvents btnSync As Logbuch_V2.FlatButton
-    Friend WithEvents toggleOnepseroncontrol As Logbuch_V2.FlatToggle
+    Friend WithEvents toggleOnePersonControl As Logbuch_V2.FlatToggle
     Friend WithEvents btnmanuellDownload As Logbuch_V2.FlatButton
     Friend WithEvents FlatMax1 As Logbuch_V2.FlatMax
     Friend WithEvents Panel5 As System.Windows.Forms.Panel

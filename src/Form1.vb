@@ -54,9 +54,9 @@ Public Class Form1
         'Wenn personcontrol in diesem Zeitpunkt true ist, dann soll die Personenkontrolle aktiviert werden sowie der Toggle, ansonsten soll auch der Toggle deaktiviert und die Personenkontrolle nicht aktiviert sein 
         If My.Settings.personcontrol = True Then
             Console.Text = Console.Text & vbNewLine & Date.Now & " Personenkontrolle wurde aktiviert (load)"
-            toggleOnepseroncontrol.Checked = True
+            toggleOnePersonControl.Checked = True
         Else
-            toggleOnepseroncontrol.Checked = False
+            toggleOnePersonControl.Checked = False
             Console.Text = Console.Text & vbNewLine & Date.Now & " Personenkontrolle wurde deaktiviert (load)"
         End If
     End Sub
@@ -327,7 +327,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub toggleOnepseroncontrol_CheckedChanged(sender As Object) Handles toggleOnepseroncontrol.CheckedChanged
+    Private Sub toggleOnePersonControl_CheckedChanged(sender As Object) Handles toggleOnePersonControl.CheckedChanged
 
         If My.Settings.personcontrol = True Then
             My.Settings.personcontrol = False

@@ -18,7 +18,7 @@ Public Class EntryTests
         Settings.autosave = False
         Dim form = Start()
         Assert.False(form.toggleAutosave.Checked)
-        Assert.True(form.toggleOnepseroncontrol.Checked)
+        Assert.True(form.toggleOnePersonControl.Checked)
         Assert.False(Settings.autosave)
         Assert.True(Settings.personcontrol)
         Forms.Form1 = Nothing
@@ -26,7 +26,7 @@ Public Class EntryTests
         Settings.personcontrol = False
         form = Start()
         Assert.True(form.toggleAutosave.Checked)
-        Assert.False(form.toggleOnepseroncontrol.Checked)
+        Assert.False(form.toggleOnePersonControl.Checked)
         Assert.True(Settings.autosave)
     End Sub
 
@@ -167,10 +167,10 @@ Public Class EntryTests
     <Fact>
     Public Sub OnePersonSwitchFlipsAndSavesTheSetting()
         Dim form = Start()
-        Click(form.toggleOnepseroncontrol)
+        Click(form.toggleOnePersonControl)
         Settings.Reload()
         Assert.False(Settings.personcontrol)
-        Click(form.toggleOnepseroncontrol)
+        Click(form.toggleOnePersonControl)
         Settings.Reload()
         Assert.True(Settings.personcontrol)
     End Sub
