@@ -226,11 +226,11 @@ Public Class Form1
 
                 Dim Dateien() As String = Directory.GetFiles(Application.StartupPath & "\Data\")
 
-                Using blacklist As ZipFile = New ZipFile
+                Using zip As ZipFile = New ZipFile
                     For Each file As String In Dateien
-                        blacklist.AddFile(file, "Data")
+                        zip.AddFile(file, "Data")
                     Next
-                    blacklist.Save(Archiv)
+                    zip.Save(Archiv)
                 End Using
 
                 Console.Text = Console.Text & vbNewLine & Date.Now & " Data Ordner wurde verpackt"
@@ -402,11 +402,11 @@ Public Class Form1
 
             Dim Dateien() As String = Directory.GetFiles(Application.StartupPath & "\Error\")
 
-            Using blacklist As ZipFile = New ZipFile
+            Using zip As ZipFile = New ZipFile
                 For Each file As String In Dateien
-                    blacklist.AddFile(file, "Data")
+                    zip.AddFile(file, "Data")
                 Next
-                blacklist.Save(Archiv)
+                zip.Save(Archiv)
             End Using
 
             Console.Text = Console.Text & vbNewLine & Date.Now & " Fehlerbehebung: Data Ordner wurde verpackt"
