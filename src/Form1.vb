@@ -118,7 +118,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub FlatButton1_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
+    Private Sub btnAdd_Click(sender As Object, e As EventArgs) Handles btnAdd.Click
         Try
 
             If wichtigcheck.Checked = False Then
@@ -217,7 +217,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FlatButton2_Click(sender As Object, e As EventArgs) Handles btnSync.Click
+    Private Sub btnSync_Click(sender As Object, e As EventArgs) Handles btnSync.Click
         If My.Settings.lokal = False Then
 
             Try
@@ -279,7 +279,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub FlatButton3_Click(sender As Object, e As EventArgs) Handles btnDel.Click
+    Private Sub btnDel_Click(sender As Object, e As EventArgs) Handles btnDel.Click
         'Löschen des selektierten Itesm in der Listbox
         Try
             listLogs.Items.RemoveAt(listLogs.SelectedIndex)
@@ -306,12 +306,12 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FlatButton4_Click(sender As Object, e As EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
         logspeichern()
         Console.Text = Console.Text & vbNewLine & Date.Now & " Datei wurde manuell gespeichert"
     End Sub
 
-    Private Sub FlatToggle1_CheckedChanged(sender As Object) Handles toggleAutosave.CheckedChanged
+    Private Sub toggleAutosave_CheckedChanged(sender As Object) Handles toggleAutosave.CheckedChanged
 
         If My.Settings.autosave = True Then
             My.Settings.autosave = False
@@ -385,7 +385,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FlatButton6_Click(sender As Object, e As EventArgs) Handles btnResetPersoncontrol.Click
+    Private Sub btnResetPersoncontrol_Click(sender As Object, e As EventArgs) Handles btnResetPersoncontrol.Click
         Try
             getting = "0"
             uploadGet()
@@ -396,7 +396,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FlatButton7_Click(sender As Object, e As EventArgs) Handles btnAutorepair.Click
+    Private Sub btnAutorepair_Click(sender As Object, e As EventArgs) Handles btnAutorepair.Click
         Try
             Dim Archiv As String = "Data.zip"
 
@@ -430,7 +430,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub FlatButton8_Click(sender As Object, e As EventArgs) Handles btnSaveftpdata.Click
+    Private Sub btnSaveftpdata_Click(sender As Object, e As EventArgs) Handles btnSaveftpdata.Click
 
         Try
             My.Settings.Server = servertxt.Text
@@ -451,7 +451,7 @@ Public Class Form1
         alert.Show()
     End Sub
 
-    Private Sub FlatButton1_Click_1(sender As Object, e As EventArgs) Handles btnmanuellDownload.Click
+    Private Sub btnmanuellDownload_Click(sender As Object, e As EventArgs) Handles btnmanuellDownload.Click
         downloadDataZip()
         extractDataZip()
     End Sub
@@ -734,7 +734,7 @@ Public Class Form1
         FlatLabel2.Text = "Autosave: " & My.Settings.Autosavetimer.ToString()
     End Sub
 
-    Private Sub FlatNumeric1_Click(sender As Object, e As EventArgs) Handles fontSizeNumeric.Click
+    Private Sub fontSizeNumeric_Click(sender As Object, e As EventArgs) Handles fontSizeNumeric.Click
         My.Settings.fontSize = fontSizeNumeric.Value
         My.Settings.Save()
         txtInhalt.Font = New Font("Segoe UI", My.Settings.fontSize, FontStyle.Regular)
