@@ -125,8 +125,7 @@ Public Class Form1
                 If Defektcheck.Checked = False Then
                     listLogs.Items.Add(txtEntry.Text & " " & Date.Now.Date)
 
-                    Dim newLogname = txtEntry.Text
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\" & newLogname & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\" & txtEntry.Text & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
                 End If
             End If
 
@@ -134,8 +133,7 @@ Public Class Form1
             If wichtigcheck.Checked = True Then
                 If Defektcheck.Checked = False Then
                     listLogs.Items.Add("WICHTIG " & txtEntry.Text & " " & Date.Now.Date)
-                    Dim newLogname = txtEntry.Text
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\WICHTIG " & newLogname & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\WICHTIG " & txtEntry.Text & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
                 End If
             End If
 
@@ -143,16 +141,14 @@ Public Class Form1
             If Defektcheck.Checked = True Then
                 If wichtigcheck.Checked = False Then
                     listLogs.Items.Add("defekt " & txtEntry.Text & " " & Date.Now.Date)
-                    Dim newLogname = txtEntry.Text
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\defekt " & newLogname & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\defekt " & txtEntry.Text & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
                 End If
             End If
 
             If Defektcheck.Checked = True Then
                 If wichtigcheck.Checked = True Then
                     listLogs.Items.Add("WD " & txtEntry.Text & " " & Date.Now.Date)
-                    Dim newLogname = txtEntry.Text
-                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\WD " & newLogname & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
+                    My.Computer.FileSystem.WriteAllText(Application.StartupPath & "\Data\WD " & txtEntry.Text & " " & Date.Now.Date & ".dat", txtInhalt.Text, False)
                 End If
             End If
             Console.Text = Console.Text & vbNewLine & Date.Now & " Neuer Log wurde erfolgreich erstellt"
@@ -195,9 +191,7 @@ Public Class Form1
             Dim Pfad As String
 
             Pfad = Application.StartupPath & "\Data\" & listLogs.SelectedItem.ToString & ".dat"
-            Text = My.Computer.FileSystem.ReadAllText(Pfad)
-
-            txtInhalt.Text = Text
+            txtInhalt.Text = My.Computer.FileSystem.ReadAllText(Pfad)
 
             Text = "Logbuch Elbeto  |  " & listLogs.SelectedItem.ToString
 
